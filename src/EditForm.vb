@@ -1,0 +1,6 @@
+''' <summary>
+''' Merges with the designer half, where all controls and layout live.
+''' </summary>
+Friend Class EditForm
+
+End Class

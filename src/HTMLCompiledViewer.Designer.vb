@@ -1,0 +1,56 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class HTMLCompiledViewer
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.HTMLWebBrowser = New System.Windows.Forms.WebBrowser()
+        Me.SuspendLayout()
+        '
+        'HTMLWebBrowser
+        '
+        Me.HTMLWebBrowser.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.HTMLWebBrowser.Location = New System.Drawing.Point(0, 0)
+        Me.HTMLWebBrowser.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.HTMLWebBrowser.MinimumSize = New System.Drawing.Size(30, 31)
+        Me.HTMLWebBrowser.Name = "HTMLWebBrowser"
+        Me.HTMLWebBrowser.Size = New System.Drawing.Size(426, 403)
+        Me.HTMLWebBrowser.TabIndex = 0
+        '
+        'HTMLCompiledViewer
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 20.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(426, 403)
+        Me.Controls.Add(Me.HTMLWebBrowser)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "HTMLCompiledViewer"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "HTML Live Viewer"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents HTMLWebBrowser As System.Windows.Forms.WebBrowser
+End Class
