@@ -14,6 +14,8 @@ Public Class ColorSettingsForm
     End Sub
 
     Private Sub ColorSettingsForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Each opening starts from a copy of the colours in use, so picks left unsaved are dropped.
+        NewColors = New ColorSchemeClass With {.ForeColor = Colors.ForeColor, .BackColor = Colors.BackColor, .TagColor = Colors.TagColor, .AttributeColor = Colors.AttributeColor, .QuoteColor = Colors.QuoteColor}
         RefreshColors()
     End Sub
 

@@ -52,7 +52,8 @@ Public Class HTMLEditForm
             If formheight > (20 * 30) + 2 Then
                 formheight = (20 * 30) + 2
             End If
-            HTMLContextMenuForm.Height = formheight
+            HTMLContextMenuForm.ClientSize = New Size(HTMLContextMenuForm.ClientSize.Width, formheight)
+            ColorChanged()
             HTMLContextMenuForm.Show()
             ' Show activates the popup, so focus goes back to the editor for typing.
             Activate()
@@ -85,9 +86,7 @@ Public Class HTMLEditForm
             If Not Loading Then
                 'Opens a text file and writes all the lines in the HTMLRichTextBox, effectively saving the contents of HTMLRichTextBox
                 Dim TextStreamWriter As New StreamWriter(HTMLFileName)
-                For Each WriteText As String In HTMLRichTextBox.Lines
-                    TextStreamWriter.WriteLine(WriteText)
-                Next
+                TextStreamWriter.Write(String.Join(vbCrLf, HTMLRichTextBox.Lines))
                 TextStreamWriter.Close()
                 HTMLCompiledViewer.HTMLWebBrowser.Navigate(New Uri(HTMLFileName))
                 Activate()
@@ -141,16 +140,36 @@ Public Class HTMLEditForm
             If e.KeyCode = Keys.Down Then
                 HTMLContextMenuForm.Activate()
                 HTMLContextMenuForm.TagListBox.Focus()
-                ' The Down key goes to the focused list and moves its selection. Handled stops the
-                ' caret moving.
-                SendKeys.Send("{DOWN}")
+                ' Down selects the list's first tag. Handled stops the caret moving.
+                HTMLContextMenuForm.TagListBox.SelectedIndex = 0
                 e.Handled = True
+            ElseIf e.KeyCode = Keys.Escape Then
+                AutoCompleteOn = False
+                HTMLContextMenuForm.Close()
             End If
         Else
             If e.KeyCode = Keys.Delete Then
                 AutoCompleteOn = False
             End If
         End If
+    End Sub
+#End Region
+
+#Region "TextRichTextBox_KeyPress Sub"
+    Private Sub TextRichTextBox_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles HTMLRichTextBox.KeyPress
+        ' "<" starts completion; each character typed after it narrows the popup's list.
+        If e.KeyChar = "<"c Then
+            AutoCompleteOn = True
+            AutoCompleteCharList = ""
+        ElseIf AutoCompleteOn And Not Char.IsControl(e.KeyChar) Then
+            AutoCompleteCharList += e.KeyChar
+        Else
+            Exit Sub
+        End If
+        AutoCompleteLength = AutoCompleteCharList.Length + 1
+        FilterPartialTagList(AutoCompleteCharList)
+        PopulateContextForm()
+        AutoCompleteOn = PartialTagList.Count > 0
     End Sub
 #End Region
 #End Region

@@ -364,7 +364,13 @@ Module HTMLLiveModule
 
         Dim CursorLocation As Integer = HTMLEditForm.HTMLRichTextBox.SelectionStart
         Dim CursorLoength As Integer = HTMLEditForm.HTMLRichTextBox.SelectionLength
-
+        If AutoCompleteOn Then
+            CursorLocation -= AutoCompleteLength
+            CursorLoength += AutoCompleteLength
+            AutoCompleteOn = False
+        End If
+        HTMLEditForm.HTMLRichTextBox.Select(CursorLocation, CursorLoength)
+        HTMLEditForm.HTMLRichTextBox.SelectedText = TextToInsert
 
     End Sub
 

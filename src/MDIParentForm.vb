@@ -6,7 +6,10 @@ Public Class MDIParentForm
     ''' </summary>
     Private Sub SetupEnvironment()
         InitalizeTagLists()
+        HTMLEditForm.MdiParent = Me
+        HTMLCompiledViewer.MdiParent = Me
         HTMLEditForm.Show()
+        ColorChanged()
 
         ToolsToolStripMenuItem.Enabled = True
         SettingsToolStripMenuItem.Enabled = True
@@ -60,7 +63,13 @@ Public Class MDIParentForm
         nOFileDialog.Title = "Choose a settings text file to import."
         Dim result As DialogResult = nOFileDialog.ShowDialog()
         If ((result <> Windows.Forms.DialogResult.Cancel) And (nOFileDialog.FileName <> "*.txt")) Then
-
+            Dim Lines() As String = IO.File.ReadAllLines(nOFileDialog.FileName)
+            Colors.ForeColor = Color.FromArgb(Lines(0))
+            Colors.BackColor = Color.FromArgb(Lines(1))
+            Colors.TagColor = Color.FromArgb(Lines(2))
+            Colors.AttributeColor = Color.FromArgb(Lines(3))
+            Colors.QuoteColor = Color.FromArgb(Lines(4))
+            ColorChanged()
         End If
     End Sub
 
