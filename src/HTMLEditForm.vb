@@ -157,11 +157,12 @@ Public Class HTMLEditForm
 
 #Region "TextRichTextBox_KeyPress Sub"
     Private Sub TextRichTextBox_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles HTMLRichTextBox.KeyPress
-        ' "<" starts completion; each character typed after it narrows the popup's list.
+        ' "<" starts completion; each character typed after it narrows the popup's list, and one
+        ' that no tag holds, such as Backspace or Enter, closes it.
         If e.KeyChar = "<"c Then
             AutoCompleteOn = True
             AutoCompleteCharList = ""
-        ElseIf AutoCompleteOn And Not Char.IsControl(e.KeyChar) Then
+        ElseIf AutoCompleteOn Then
             AutoCompleteCharList += e.KeyChar
         Else
             Exit Sub

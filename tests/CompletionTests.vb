@@ -41,7 +41,7 @@ Public Class CompletionTests
     End Sub
 
     <Fact>
-    Public Sub NoMatchOrEscapeClosesThePopupAndTurnsCompletionOff()
+    Public Sub NoMatchBackspaceOrEscapeClosesThePopupAndTurnsCompletionOff()
         UI.Run(Sub()
                    OpenEmptyBody()
                    Dim Editor As RichTextBox = Forms.HTMLEditForm.HTMLRichTextBox
@@ -51,6 +51,10 @@ Public Class CompletionTests
                    Assert.Equal("<zz", Editor.Lines(1))
                    UI.Press(Editor, Keys.Down)
                    Assert.Equal(2, Editor.GetLineFromCharIndex(Editor.SelectionStart))
+
+                   UI.Type(Editor, "<h" & vbBack)
+                   Assert.False(Forms.HTMLContextMenuForm.Visible)
+                   Assert.False(AutoCompleteOn)
 
                    UI.Type(Editor, "<")
                    Assert.True(Forms.HTMLContextMenuForm.Visible)
