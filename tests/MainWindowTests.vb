@@ -19,8 +19,9 @@ Public Class MainWindowTests
                    Dim Swatches As Color() = Nothing
                    Dim BackBeforeSave As Color
                    Dim Dialog As ColorSettingsForm = Forms.ColorSettingsForm
+                   Dim SwatchColors As Func(Of Color()) = Function() {Dialog.ForeColorRectangleShape.FillColor, Dialog.BackColorRectangleShape.FillColor, Dialog.TagColorRectangleShape.FillColor, Dialog.AttributeColorRectangleShape.FillColor, Dialog.QuoteColorRectangleShape.FillColor}
                    UI.Answer("Save", Seen:=Sub()
-                                                Swatches = {Dialog.ForeColorRectangleShape.FillColor, Dialog.BackColorRectangleShape.FillColor, Dialog.TagColorRectangleShape.FillColor, Dialog.AttributeColorRectangleShape.FillColor, Dialog.QuoteColorRectangleShape.FillColor}
+                                                Swatches = SwatchColors()
                                                 Dialog.TextColorDialog.Color = Color.Yellow
                                                 UI.Answer("OK")
                                                 Dialog.ChangeBackColorButton.PerformClick()
@@ -47,7 +48,7 @@ Public Class MainWindowTests
                    UI.Answer("", Seen:=Sub()
                                             BackBeforeReset = Dialog.BackColorRectangleShape.FillColor
                                             Dialog.ResetColorsButton.PerformClick()
-                                            Swatches = {Dialog.ForeColorRectangleShape.FillColor, Dialog.BackColorRectangleShape.FillColor, Dialog.TagColorRectangleShape.FillColor, Dialog.AttributeColorRectangleShape.FillColor, Dialog.QuoteColorRectangleShape.FillColor}
+                                            Swatches = SwatchColors()
                                         End Sub)
                    Forms.MDIParentForm.ColorsToolStripMenuItem.PerformClick()
                    Assert.Equal(Color.Yellow.ToArgb(), BackBeforeReset.ToArgb())
