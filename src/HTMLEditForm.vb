@@ -86,7 +86,7 @@ Public Class HTMLEditForm
             If Not Loading Then
                 'Opens a text file and writes all the lines in the HTMLRichTextBox, effectively saving the contents of HTMLRichTextBox
                 Dim TextStreamWriter As New StreamWriter(HTMLFileName)
-                TextStreamWriter.Write(String.Join(vbCrLf, HTMLRichTextBox.Lines))
+                TextStreamWriter.Write(HTMLRichTextBox.Text)
                 TextStreamWriter.Close()
                 HTMLCompiledViewer.HTMLWebBrowser.Navigate(New Uri(HTMLFileName))
                 Activate()

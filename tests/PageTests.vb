@@ -31,15 +31,23 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub EachEditIsSavedToTheFile()
+    Public Sub EachEditIsSavedToTheFileAtEveryWidth()
         UI.Run(Sub()
                    UI.Start()
-                   Dim Path As String = UI.Page(Lines)
+                   Dim Expected As String() = {"<html><head><title>Mine</title></head>", "<body><p>Hello one</p>", "<p>Line two</p></body></html>"}
+                   Dim Path As String = UI.Page()
+                   IO.File.WriteAllText(Path, String.Join(vbCrLf, Expected))
                    UI.OpenPage(Path)
+                   Assert.Equal(Expected, IO.File.ReadAllLines(Path))
                    Dim Editor As RichTextBox = Forms.HTMLEditForm.HTMLRichTextBox
-                   Editor.SelectionStart = Editor.TextLength
-                   UI.Type(Editor, "x")
-                   Assert.Equal(Lines.Concat({"x"}), IO.File.ReadAllLines(Path))
+                   For Width As Integer = 300 To 1000 Step 5
+                       Forms.MDIParentForm.Width = Width
+                       ' The end of the last line, before the line end that opening adds.
+                       Editor.SelectionStart = Editor.TextLength - 2
+                       UI.Type(Editor, "x")
+                       Expected(2) &= "x"
+                       Assert.Equal(Expected, IO.File.ReadAllLines(Path))
+                   Next
                End Sub)
     End Sub
 

@@ -21,6 +21,14 @@ Module UI
                                            Parking.CreateControl()
                                            Context = SynchronizationContext.Current
                                            AddHandler Application.ThreadException, Sub(Sender, e) Failure = e.Exception
+                                           ' The program's error box fails the test, and is closed so that the test goes on.
+                                           Dim Guard As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+                                           AddHandler Guard.Tick, Sub()
+                                                                      For Each Box As Form In Application.OpenForms.Cast(Of Form).Where(Function(Open) Open.Modal AndAlso Open.Text = "HTML Live View - Error").ToList()
+                                                                          Failure = New Exception("The error box showed.")
+                                                                          Box.Close()
+                                                                      Next
+                                                                  End Sub
                                            Ready.Set()
                                            Application.Run()
                                        End Sub)
@@ -35,7 +43,7 @@ Module UI
                          Try
                              Body()
                          Catch ex As Exception
-                             Failure = ex
+                             If Failure Is Nothing Then Failure = ex
                          End Try
                          Done.Set()
                      End Sub, Nothing)
