@@ -12,7 +12,6 @@ Public Class CompletionTests
     Public Sub TagListDoubleClickInsertsTheTagAtTheCursor()
         UI.Run(Sub()
                    Dim Path As String = OpenEmptyBody()
-                   Dim Editor As RichTextBox = Forms.HTMLEditForm.HTMLRichTextBox
                    Forms.MDIParentForm.TagListToolStripMenuItem.PerformClick()
                    UI.Pump()
                    Dim List As ListBox = Forms.HTMLTagListForm.TagListBox
