@@ -45,7 +45,7 @@ Public Class HTMLEditForm
             Dim p As Point = HTMLRichTextBox.GetPositionFromCharIndex(HTMLRichTextBox.SelectionStart)
             ' Places the popup 100 px below the caret.
             p.Y += 100
-            HTMLContextMenuForm.Location = p
+            HTMLContextMenuForm.Location = HTMLRichTextBox.PointToScreen(p)
             ' 20 px per item to match ItemHeight, plus 2 for the border. It is capped at 30 items,
             ' or 602 px. For example, 5 tags give 102.
             Dim formheight As Integer = (HTMLContextMenuForm.TagListBox.Items.Count * 20) + 2
@@ -85,9 +85,9 @@ Public Class HTMLEditForm
         Try
             If Not Loading Then
                 'Opens a text file and writes all the lines in the HTMLRichTextBox, effectively saving the contents of HTMLRichTextBox
-                Dim TextStreamWriter As New StreamWriter(HTMLFileName)
-                TextStreamWriter.Write(HTMLRichTextBox.Text)
-                TextStreamWriter.Close()
+                Using TextStreamWriter As New StreamWriter(HTMLFileName)
+                    TextStreamWriter.Write(HTMLRichTextBox.Text)
+                End Using
                 HTMLCompiledViewer.HTMLWebBrowser.Navigate(New Uri(HTMLFileName))
                 Activate()
             End If
@@ -143,7 +143,7 @@ Public Class HTMLEditForm
                 ' Down selects the list's first tag. Handled stops the caret moving.
                 HTMLContextMenuForm.TagListBox.SelectedIndex = 0
                 e.Handled = True
-            ElseIf e.KeyCode = Keys.Escape Then
+            ElseIf e.KeyCode = Keys.Escape Or e.KeyCode = Keys.Delete Then
                 AutoCompleteOn = False
                 HTMLContextMenuForm.Close()
             End If

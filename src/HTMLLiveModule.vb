@@ -179,7 +179,7 @@ Module HTMLLiveModule
         SeperatedTagList.Add("<em>")
         SeperatedTagList.Add("</em>")
         SeperatedTagList.Add("<fieldset>")
-        SeperatedTagList.Add("</fieldset> ")
+        SeperatedTagList.Add("</fieldset>")
         SeperatedTagList.Add("<form>")
         SeperatedTagList.Add("</form>")
         SeperatedTagList.Add("<frame>")
@@ -195,7 +195,7 @@ Module HTMLLiveModule
         SeperatedTagList.Add("</h4>")
         SeperatedTagList.Add("<h5>")
         SeperatedTagList.Add("</h5>")
-        SeperatedTagList.Add("<h6> ")
+        SeperatedTagList.Add("<h6>")
         SeperatedTagList.Add("</h6>")
         SeperatedTagList.Add("<head>")
         SeperatedTagList.Add("</head>")
@@ -280,6 +280,9 @@ Module HTMLLiveModule
         SeperatedTagList.Add("<tt>")
         SeperatedTagList.Add("</tt>")
         SeperatedTagList.Add("<ul>")
+        SeperatedTagList.Add("</ul>")
+        SeperatedTagList.Add("<var>")
+        SeperatedTagList.Add("</var>")
     End Sub
     ''' <summary>
     ''' For example, "index.html" gives the title "HTML Live View - [index.html]".
