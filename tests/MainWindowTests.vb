@@ -8,7 +8,6 @@ Public Class MainWindowTests
                        Assert.False(.ToolsToolStripMenuItem.Enabled)
                        Assert.False(.SettingsToolStripMenuItem.Enabled)
                    End With
-                   Assert.Equal({"</ul>", "<var>", "</var>"}, SeperatedTagList.Skip(SeperatedTagList.IndexOf("<ul>") + 1))
                End Sub)
     End Sub
 

@@ -15,6 +15,7 @@ Public Class PageTests
                    End With
                    Assert.Equal(String.Join(vbLf, Lines) & vbLf, Forms.HTMLEditForm.HTMLRichTextBox.Text.Replace(vbCr, ""))
                    Assert.Equal(Lines, IO.File.ReadAllLines(Path))
+                   Assert.Equal({"</ul>", "<var>", "</var>"}, SeperatedTagList.Skip(SeperatedTagList.IndexOf("<ul>") + 1))
                End Sub)
     End Sub
 
