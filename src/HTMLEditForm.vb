@@ -134,8 +134,8 @@ Public Class HTMLEditForm
     End Sub
 #End Region
 
-#Region "TextRichTextBox_KeyDown Sub"
-    Private Sub TextRichTextBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles HTMLRichTextBox.KeyDown
+#Region "HTMLRichTextBox_KeyDown Sub"
+    Private Sub HTMLRichTextBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles HTMLRichTextBox.KeyDown
         If AutoCompleteOn = True Then
             If e.KeyCode = Keys.Down Then
                 HTMLContextMenuForm.Activate()
@@ -155,8 +155,8 @@ Public Class HTMLEditForm
     End Sub
 #End Region
 
-#Region "TextRichTextBox_KeyPress Sub"
-    Private Sub TextRichTextBox_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles HTMLRichTextBox.KeyPress
+#Region "HTMLRichTextBox_KeyPress Sub"
+    Private Sub HTMLRichTextBox_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles HTMLRichTextBox.KeyPress
         ' "<" starts completion; each character typed after it narrows the popup's list, and one
         ' that no tag holds, such as Backspace or Enter, closes it.
         If e.KeyChar = "<"c Then
