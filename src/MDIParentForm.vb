@@ -84,9 +84,9 @@ Public Class MDIParentForm
 
     Private Sub ExportSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportSettingsToolStripMenuItem.Click
         ' The file always goes to the startup folder, and each export overwrites it.
-        Dim nOFileDialog As New IO.StreamWriter(Application.StartupPath + "\HTMLLiveViewSettings.txt")
-        nOFileDialog.Write(Colors.ToString())
-        nOFileDialog.Close()
+        Dim SettingsStreamWriter As New IO.StreamWriter(Application.StartupPath + "\HTMLLiveViewSettings.txt")
+        SettingsStreamWriter.Write(Colors.ToString())
+        SettingsStreamWriter.Close()
         MessageBox.Show("Color Settings file exported to:" + vbCrLf + Application.StartupPath + "\HTMLLiveViewSettings.txt", "HTML Live View - Export Settings", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
